@@ -28,3 +28,5 @@ Imports System.Runtime.InteropServices
 
 <Assembly: AssemblyVersion("3.3.0.0")>
 <Assembly: AssemblyFileVersion("3.3.0.0")>
+
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("App.Tests")>
