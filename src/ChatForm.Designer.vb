@@ -117,216 +117,177 @@ Partial Class ChatForm
         UserTimer = New Timer(components)
         ScrollTimer = New Timer(components)
         SuspendLayout()
-        '
-        'MainMenuStrip
-        '
         AboutMenuItem.DropDownItems.AddRange(New ToolStripItem() {SecondAboutMenuItem, CreditsMenuItem, HowToUseMenuItem, WebsiteMenuItem})
         MainMenuStrip.Items.Add(AboutMenuItem)
-        '
-        'SettingsGroup
-        '
         SettingsGroup.Text = "Chat text"
-        SettingsGroup.Bounds = New Rectangle(10, 30, 330, 200)
+        SettingsGroup.SetBounds(10, 30, 330, 200)
         SettingsGroup.Controls.AddRange(New Control() {SendRichTextBox, BoldTextButton, ItalicTextButton, UnderlineTextButton, SmallTextButton, MediumTextButton, LargeTextButton, ChatTextColorButton, FaderCheckBox, FadeColor1Box, FadeColor2Box, ChatMultiplierBox, SendButton})
-        SendRichTextBox.Bounds = New Rectangle(10, 20, 310, 80)
-        BoldTextButton.Bounds = New Rectangle(10, 105, 30, 25)
-        BoldTextButton.Font = New Font(Font, FontStyle.Bold)
+        SendRichTextBox.SetBounds(10, 20, 310, 80)
+        BoldTextButton.SetBounds(10, 105, 30, 25)
         BoldTextButton.Text = "B"
-        ItalicTextButton.Bounds = New Rectangle(45, 105, 30, 25)
-        ItalicTextButton.Font = New Font(Font, FontStyle.Italic)
+        ItalicTextButton.SetBounds(45, 105, 30, 25)
         ItalicTextButton.Text = "I"
-        UnderlineTextButton.Bounds = New Rectangle(80, 105, 30, 25)
-        UnderlineTextButton.Font = New Font(Font, FontStyle.Underline)
+        UnderlineTextButton.SetBounds(80, 105, 30, 25)
         UnderlineTextButton.Text = "U"
-        SmallTextButton.Bounds = New Rectangle(130, 105, 60, 25)
+        SmallTextButton.SetBounds(130, 105, 60, 25)
         SmallTextButton.Text = "Small"
-        MediumTextButton.Bounds = New Rectangle(195, 105, 60, 25)
+        MediumTextButton.SetBounds(195, 105, 60, 25)
         MediumTextButton.Text = "Medium"
-        LargeTextButton.Bounds = New Rectangle(260, 105, 60, 25)
+        LargeTextButton.SetBounds(260, 105, 60, 25)
         LargeTextButton.Text = "Large"
-        ChatTextColorButton.Bounds = New Rectangle(10, 135, 100, 25)
+        ChatTextColorButton.SetBounds(10, 135, 100, 25)
         ChatTextColorButton.Text = "Text colour"
-        FaderCheckBox.Bounds = New Rectangle(130, 137, 60, 22)
+        FaderCheckBox.SetBounds(130, 137, 60, 22)
         FaderCheckBox.Text = "Fade"
-        FadeColor1Box.Bounds = New Rectangle(195, 137, 25, 22)
+        FadeColor1Box.SetBounds(195, 137, 25, 22)
         FadeColor1Box.BackColor = Color.Red
         FadeColor1Box.BorderStyle = BorderStyle.FixedSingle
-        FadeColor2Box.Bounds = New Rectangle(225, 137, 25, 22)
+        FadeColor2Box.SetBounds(225, 137, 25, 22)
         FadeColor2Box.BackColor = Color.Blue
         FadeColor2Box.BorderStyle = BorderStyle.FixedSingle
-        ChatMultiplierBox.Bounds = New Rectangle(260, 137, 60, 22)
+        ChatMultiplierBox.SetBounds(260, 137, 60, 22)
         ChatMultiplierBox.Minimum = 1
-        SendButton.Bounds = New Rectangle(230, 165, 90, 28)
+        SendButton.SetBounds(230, 165, 90, 28)
         SendButton.Text = "Send"
-        '
-        'RoomGroup
-        '
         RoomGroup.Text = "Chat room"
-        RoomGroup.Bounds = New Rectangle(10, 235, 330, 135)
+        RoomGroup.SetBounds(10, 235, 330, 135)
         RoomGroup.Controls.AddRange(New Control() {RoomPromptLabel, RoomSelector, RoomPictureBox, RoomLabel, RoomCheckBox, StartButton, StopButton, ClientLabel})
-        RoomPromptLabel.Bounds = New Rectangle(10, 22, 75, 20)
+        RoomPromptLabel.SetBounds(10, 22, 75, 20)
         RoomPromptLabel.Text = "Room title:"
-        RoomSelector.Bounds = New Rectangle(85, 19, 200, 22)
-        RoomPictureBox.Bounds = New Rectangle(290, 19, 30, 22)
+        RoomSelector.SetBounds(85, 19, 200, 22)
+        RoomPictureBox.SetBounds(290, 19, 30, 22)
         RoomPictureBox.BackColor = Color.SteelBlue
-        RoomLabel.Bounds = New Rectangle(10, 47, 310, 18)
-        RoomCheckBox.Bounds = New Rectangle(10, 66, 310, 24)
+        RoomLabel.SetBounds(10, 47, 310, 18)
+        RoomCheckBox.SetBounds(10, 66, 310, 24)
         RoomCheckBox.Text = "Bring the room to the front when sending"
-        StartButton.Bounds = New Rectangle(10, 97, 75, 27)
+        StartButton.SetBounds(10, 97, 75, 27)
         StartButton.Text = "Start"
-        StopButton.Bounds = New Rectangle(90, 97, 75, 27)
+        StopButton.SetBounds(90, 97, 75, 27)
         StopButton.Text = "Stop"
         StopButton.Enabled = False
-        ClientLabel.Bounds = New Rectangle(170, 102, 150, 18)
-        '
-        'UserGroup
-        '
+        ClientLabel.SetBounds(170, 102, 150, 18)
         UserGroup.Text = "Greeted users"
-        UserGroup.Bounds = New Rectangle(10, 375, 330, 165)
+        UserGroup.SetBounds(10, 375, 330, 165)
         UserGroup.Controls.AddRange(New Control() {UserPictureBox, UserLabel, UserCheckBox, UserListBox, UserCountLabel, DeleteButton})
-        UserPictureBox.Bounds = New Rectangle(10, 20, 30, 22)
+        UserPictureBox.SetBounds(10, 20, 30, 22)
         UserPictureBox.BackColor = Color.SteelBlue
-        UserLabel.Bounds = New Rectangle(45, 23, 275, 18)
-        UserCheckBox.Bounds = New Rectangle(10, 45, 310, 24)
+        UserLabel.SetBounds(45, 23, 275, 18)
+        UserCheckBox.SetBounds(10, 45, 310, 24)
         UserCheckBox.Text = "Greet each user only once"
-        UserListBox.Bounds = New Rectangle(10, 72, 220, 84)
-        UserCountLabel.Bounds = New Rectangle(240, 72, 80, 18)
+        UserListBox.SetBounds(10, 72, 220, 84)
+        UserCountLabel.SetBounds(240, 72, 80, 18)
         UserCountLabel.Text = "Greeted: 0"
-        DeleteButton.Bounds = New Rectangle(240, 129, 80, 27)
+        DeleteButton.SetBounds(240, 129, 80, 27)
         DeleteButton.Text = "Delete"
-        '
-        'Greeting
-        '
-        GreeterCheckBox.Bounds = New Rectangle(350, 30, 255, 24)
+        GreeterCheckBox.SetBounds(350, 30, 255, 24)
         GreeterCheckBox.Text = "Greet users who join"
         GreeterCheckBox.Checked = True
-        MessageHintLabel.Bounds = New Rectangle(350, 56, 255, 16)
+        MessageHintLabel.SetBounds(350, 56, 255, 16)
         MessageHintLabel.Text = "Greeting (%n is the name):"
-        MessageTextBox.Bounds = New Rectangle(350, 74, 180, 22)
+        MessageTextBox.SetBounds(350, 74, 180, 22)
         MessageTextBox.Text = "Welcome to the room, %n!"
         MessageTextBox.ReadOnly = True
-        EditButton.Bounds = New Rectangle(535, 72, 70, 26)
+        EditButton.SetBounds(535, 72, 70, 26)
         EditButton.Text = "Edit"
-        NicknameHintLabel.Bounds = New Rectangle(350, 104, 45, 18)
+        NicknameHintLabel.SetBounds(350, 104, 45, 18)
         NicknameHintLabel.Text = "Name:"
-        NicknameTextBox.Bounds = New Rectangle(395, 101, 135, 22)
-        JoinMessageButton.Bounds = New Rectangle(535, 99, 70, 26)
+        NicknameTextBox.SetBounds(395, 101, 135, 22)
+        JoinMessageButton.SetBounds(535, 99, 70, 26)
         JoinMessageButton.Text = "Greet"
-        BotMessageRichTextBox.Bounds = New Rectangle(350, 130, 255, 45)
+        BotMessageRichTextBox.SetBounds(350, 130, 255, 45)
         BotMessageRichTextBox.ReadOnly = True
-        '
-        'CountryGroup
-        '
         CountryGroup.Text = "Country"
-        CountryGroup.Bounds = New Rectangle(350, 180, 255, 115)
+        CountryGroup.SetBounds(350, 180, 255, 115)
         CountryGroup.Controls.AddRange(New Control() {CountryCheckBox, CountryPictureBox, CountryPromptLabel, CountryNameTextBox, CountryTextBox, CountryLabel})
-        CountryCheckBox.Bounds = New Rectangle(10, 17, 200, 24)
+        CountryCheckBox.SetBounds(10, 17, 200, 24)
         CountryCheckBox.Text = "Add a country line"
-        CountryPictureBox.Bounds = New Rectangle(220, 18, 25, 22)
+        CountryPictureBox.SetBounds(220, 18, 25, 22)
         CountryPictureBox.BackColor = Color.SeaGreen
-        CountryPromptLabel.Bounds = New Rectangle(10, 45, 60, 18)
+        CountryPromptLabel.SetBounds(10, 45, 60, 18)
         CountryPromptLabel.Text = "Country:"
-        CountryNameTextBox.Bounds = New Rectangle(70, 42, 175, 22)
+        CountryNameTextBox.SetBounds(70, 42, 175, 22)
         CountryNameTextBox.Enabled = False
-        CountryTextBox.Bounds = New Rectangle(10, 67, 235, 22)
+        CountryTextBox.SetBounds(10, 67, 235, 22)
         CountryTextBox.Text = "Greetings to everyone in %c."
         CountryTextBox.Enabled = False
-        CountryLabel.Bounds = New Rectangle(10, 92, 235, 18)
-        '
-        'Room lines and archive
-        '
-        LineHintLabel.Bounds = New Rectangle(350, 300, 255, 16)
+        CountryLabel.SetBounds(10, 92, 235, 18)
+        LineHintLabel.SetBounds(350, 300, 255, 16)
         LineHintLabel.Text = "Last line in the room:"
-        LastLineTextBox.Bounds = New Rectangle(350, 317, 255, 22)
+        LastLineTextBox.SetBounds(350, 317, 255, 22)
         LastLineTextBox.ReadOnly = True
-        LastLineHintLabel.Bounds = New Rectangle(350, 343, 255, 16)
+        LastLineHintLabel.SetBounds(350, 343, 255, 16)
         LastLineHintLabel.Text = "Without its time stamp:"
-        LastLineNoTimeStampBox.Bounds = New Rectangle(350, 360, 255, 22)
+        LastLineNoTimeStampBox.SetBounds(350, 360, 255, 22)
         LastLineNoTimeStampBox.ReadOnly = True
-        ArchiveRichTextBox.Bounds = New Rectangle(350, 388, 255, 120)
+        ArchiveRichTextBox.SetBounds(350, 388, 255, 120)
         ArchiveRichTextBox.ReadOnly = True
-        UpButton.Bounds = New Rectangle(610, 388, 50, 27)
+        UpButton.SetBounds(610, 388, 50, 27)
         UpButton.Text = "Up"
-        DownButton.Bounds = New Rectangle(610, 481, 50, 27)
+        DownButton.SetBounds(610, 481, 50, 27)
         DownButton.Text = "Down"
-        ArchiveTextBox.Bounds = New Rectangle(350, 514, 125, 22)
+        ArchiveTextBox.SetBounds(350, 514, 125, 22)
         ArchiveTextBox.Text = "archive.txt"
-        SaveButton.Bounds = New Rectangle(480, 512, 60, 26)
+        SaveButton.SetBounds(480, 512, 60, 26)
         SaveButton.Text = "Save"
-        ClearButton.Bounds = New Rectangle(545, 512, 60, 26)
+        ClearButton.SetBounds(545, 512, 60, 26)
         ClearButton.Text = "Clear"
-        '
-        'SecondGroup
-        '
         SecondGroup.Text = "Room details"
-        SecondGroup.Bounds = New Rectangle(670, 30, 200, 325)
+        SecondGroup.SetBounds(670, 30, 200, 325)
         SecondGroup.Controls.AddRange(New Control() {ServerHintLabel, ServerTextBox, NameHintLabel, AliasTextBox, ValueHintLabel, ColorTextBox, LimitHintLabel, MessageLimitTextBox, TopicHintLabel, TopicTextBox, PortHintLabel, SecondaryTextBox, RoomListBox, ChannelListBox, RoomListView, NameLabel, TimeLabel})
-        ServerHintLabel.Bounds = New Rectangle(8, 23, 50, 18)
+        ServerHintLabel.SetBounds(8, 23, 50, 18)
         ServerHintLabel.Text = "Server:"
-        ServerTextBox.Bounds = New Rectangle(60, 20, 130, 22)
-        NameHintLabel.Bounds = New Rectangle(8, 49, 50, 18)
+        ServerTextBox.SetBounds(60, 20, 130, 22)
+        NameHintLabel.SetBounds(8, 49, 50, 18)
         NameHintLabel.Text = "Alias:"
-        AliasTextBox.Bounds = New Rectangle(60, 46, 130, 22)
-        ValueHintLabel.Bounds = New Rectangle(8, 75, 50, 18)
+        AliasTextBox.SetBounds(60, 46, 130, 22)
+        ValueHintLabel.SetBounds(8, 75, 50, 18)
         ValueHintLabel.Text = "Colour:"
-        ColorTextBox.Bounds = New Rectangle(60, 72, 130, 22)
-        LimitHintLabel.Bounds = New Rectangle(8, 101, 50, 18)
+        ColorTextBox.SetBounds(60, 72, 130, 22)
+        LimitHintLabel.SetBounds(8, 101, 50, 18)
         LimitHintLabel.Text = "Limit:"
-        MessageLimitTextBox.Bounds = New Rectangle(60, 98, 130, 22)
-        TopicHintLabel.Bounds = New Rectangle(8, 127, 50, 18)
+        MessageLimitTextBox.SetBounds(60, 98, 130, 22)
+        TopicHintLabel.SetBounds(8, 127, 50, 18)
         TopicHintLabel.Text = "Topic:"
-        TopicTextBox.Bounds = New Rectangle(60, 124, 130, 22)
-        PortHintLabel.Bounds = New Rectangle(8, 153, 50, 18)
+        TopicTextBox.SetBounds(60, 124, 130, 22)
+        PortHintLabel.SetBounds(8, 153, 50, 18)
         PortHintLabel.Text = "Port:"
-        SecondaryTextBox.Bounds = New Rectangle(60, 150, 130, 22)
-        RoomListBox.Bounds = New Rectangle(8, 178, 88, 60)
-        ChannelListBox.Bounds = New Rectangle(102, 178, 88, 60)
-        RoomListView.Bounds = New Rectangle(8, 243, 182, 50)
-        NameLabel.Bounds = New Rectangle(8, 298, 88, 18)
+        SecondaryTextBox.SetBounds(60, 150, 130, 22)
+        RoomListBox.SetBounds(8, 178, 88, 60)
+        ChannelListBox.SetBounds(102, 178, 88, 60)
+        RoomListView.SetBounds(8, 243, 182, 50)
+        NameLabel.SetBounds(8, 298, 88, 18)
         NameLabel.Text = "Name"
-        TimeLabel.Bounds = New Rectangle(102, 298, 88, 18)
+        TimeLabel.SetBounds(102, 298, 88, 18)
         TimeLabel.Text = "Time"
-        '
-        'ExtraGroup
-        '
-        ExtraButton.Bounds = New Rectangle(670, 360, 95, 27)
+        ExtraButton.SetBounds(670, 360, 95, 27)
         ExtraButton.Text = "Extra..."
-        CreditsButton.Bounds = New Rectangle(775, 360, 95, 27)
+        CreditsButton.SetBounds(775, 360, 95, 27)
         CreditsButton.Text = "Credits"
         ExtraGroup.Text = "Extra"
-        ExtraGroup.Bounds = New Rectangle(670, 392, 200, 110)
+        ExtraGroup.SetBounds(670, 392, 200, 110)
         ExtraGroup.Controls.AddRange(New Control() {UnknownTextBox, WebBrowserCheckBox, WebBrowserTextBox})
         ExtraGroup.Visible = False
-        UnknownTextBox.Bounds = New Rectangle(8, 20, 182, 22)
+        UnknownTextBox.SetBounds(8, 20, 182, 22)
         UnknownTextBox.Text = "DlgGroupChat Window Class"
-        WebBrowserCheckBox.Bounds = New Rectangle(8, 46, 182, 24)
+        WebBrowserCheckBox.SetBounds(8, 46, 182, 24)
         WebBrowserCheckBox.Text = "Open a page for each user"
-        WebBrowserTextBox.Bounds = New Rectangle(8, 74, 182, 22)
+        WebBrowserTextBox.SetBounds(8, 74, 182, 22)
         WebBrowserTextBox.Text = "https://example.com/users/%n"
         WebBrowserTextBox.Enabled = False
-        FirstLinkLabel.Bounds = New Rectangle(670, 508, 200, 18)
+        FirstLinkLabel.SetBounds(670, 508, 200, 18)
         FirstLinkLabel.Text = "https://example.com/"
-        SecondLinkLabel.Bounds = New Rectangle(670, 528, 200, 18)
+        SecondLinkLabel.SetBounds(670, 528, 200, 18)
         SecondLinkLabel.Text = "https://example.com/help/"
-        PromptLabel.Bounds = New Rectangle(10, 548, 860, 18)
+        PromptLabel.SetBounds(10, 548, 860, 18)
         PromptLabel.Text = "Point at a control to read what it does:"
-        InfoLabel.Bounds = New Rectangle(10, 568, 860, 20)
-        '
-        'Components
-        '
+        InfoLabel.SetBounds(10, 568, 860, 20)
         ToolTip.SetToolTip(RoomPictureBox, "Find the room window")
         ToolTip.SetToolTip(UserPictureBox, "Find the room's chat text, input box and send button")
         ToolTip.SetToolTip(CountryPictureBox, "Switch the country line on or off")
-        ToolTip.SetToolTip(FadeColor1Box, "First fade colour")
-        ToolTip.SetToolTip(FadeColor2Box, "Second fade colour")
-        ToolTip.SetToolTip(ChatMultiplierBox, "How many times each chat text is sent")
         FadeTimer.Interval = 300
         UserTimer.Interval = 1000
         ScrollTimer.Interval = 500
         ScrollTimer.Enabled = True
-        '
-        'ChatForm
-        '
         ClientSize = New Size(880, 595)
         Controls.AddRange(New Control() {MainMenuStrip, SettingsGroup, RoomGroup, UserGroup, GreeterCheckBox, MessageHintLabel, MessageTextBox, EditButton, NicknameHintLabel, NicknameTextBox, JoinMessageButton, BotMessageRichTextBox, CountryGroup, LineHintLabel, LastLineTextBox, LastLineHintLabel, LastLineNoTimeStampBox, ArchiveRichTextBox, UpButton, DownButton, ArchiveTextBox, SaveButton, ClearButton, SecondGroup, ExtraButton, CreditsButton, ExtraGroup, FirstLinkLabel, SecondLinkLabel, PromptLabel, InfoLabel})
         Text = My.Application.Info.ProductName

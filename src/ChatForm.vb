@@ -290,109 +290,108 @@ Partial Public Class ChatForm
     End Property
 #End Region
 
-#Region "Hints"
-    Private Sub FaderCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FaderCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Fades the chat text from the first colour box to the second."
     End Sub
 
-    Private Sub ChatTextColorButton_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChatTextColorButton_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Picks the colour of the selected chat text."
     End Sub
 
-    Private Sub ChatMultiplierBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChatMultiplierBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "How many times each chat text is sent to the room."
     End Sub
 
-    Private Sub JoinMessageButton_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub JoinMessageButton_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Greets the name in the name box now."
     End Sub
 
-    Private Sub GreeterCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GreeterCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Greets each user who joins the watched room."
     End Sub
 
-    Private Sub MessageTextBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MessageTextBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "The greeting; %n stands for the user's name."
     End Sub
 
-    Private Sub CountryCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CountryCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Adds the country line to each greeting; %c stands for the country."
     End Sub
 
-    Private Sub WebBrowserTextBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub WebBrowserTextBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "The address opened for each greeted user; %n stands for the name."
     End Sub
 
-    Private Sub WebBrowserCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub WebBrowserCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Opens an address in the web browser for each greeted user."
     End Sub
 
-    Private Sub StopButton_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopButton_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Stops watching the room."
     End Sub
 
-    Private Sub RoomCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RoomCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Brings the room window to the front before each message."
     End Sub
 
-    Private Sub StartButton_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StartButton_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Finds the room and watches it for new lines."
     End Sub
 
-    Private Sub UserCheckBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UserCheckBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "Greets a user in the greeted list no second time."
     End Sub
 
-    Private Sub UnknownTextBox_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UnknownTextBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "The window class of the chat program's room."
     End Sub
-#End Region
 
-#Region "Chat text"
-    Private Sub SetSelectionFont(ByVal style As FontStyle, ByVal size As Single)
+    Private Sub SetSelectionFont(style As FontStyle, size As Single)
         Dim current As Font = If(SendRichTextBox.SelectionFont, SendRichTextBox.Font)
         SendRichTextBox.SelectionFont = New Font(current.FontFamily, If(size > 0, size, current.Size), current.Style Xor style)
+        'Selecting again refreshes SelectionFont, which Mono keeps from before the change.
+        SendRichTextBox.Select(SendRichTextBox.SelectionStart, SendRichTextBox.SelectionLength)
     End Sub
 
-    Private Sub BoldTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BoldTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Bold, 0)
     End Sub
 
-    Private Sub ItalicTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ItalicTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Italic, 0)
     End Sub
 
-    Private Sub UnderlineTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UnderlineTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Underline, 0)
     End Sub
 
-    Private Sub SmallTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SmallTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Regular, 8)
     End Sub
 
-    Private Sub MediumTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MediumTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Regular, 11)
     End Sub
 
-    Private Sub LargeTextButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LargeTextButton_Click(sender As Object, e As EventArgs)
         SetSelectionFont(FontStyle.Regular, 16)
     End Sub
 
-    Private Sub ChatTextColorButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChatTextColorButton_Click(sender As Object, e As EventArgs)
         If ChatColorDialog.ShowDialog() <> DialogResult.OK Then Return
         CustomColor1 = ChatColorDialog.Color
         SendRichTextBox.SelectionColor = CustomColor1
     End Sub
 
-    Private Sub FadeColor1Box_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FadeColor1Box_Click(sender As Object, e As EventArgs)
         If ChatColorDialog.ShowDialog() = DialogResult.OK Then FadeColor1Box.BackColor = ChatColorDialog.Color
     End Sub
 
-    Private Sub FadeColor2Box_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FadeColor2Box_Click(sender As Object, e As EventArgs)
         If ChatColorDialog.ShowDialog() = DialogResult.OK Then FadeColor2Box.BackColor = ChatColorDialog.Color
     End Sub
 
-    Private Sub FaderCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FaderCheckBox_CheckedChanged(sender As Object, e As EventArgs)
         fadeActive = FaderCheckBox.Checked
         FadeTimer.Enabled = fadeActive
         If fadeActive Then Return
@@ -402,10 +401,7 @@ Partial Public Class ChatForm
         SendRichTextBox.Select(start, length)
     End Sub
 
-    ''' <summary>
-    ''' Colours each character between the two fade colours by its place in the text.
-    ''' </summary>
-    Private Sub FadeTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FadeTimer_Tick(sender As Object, e As EventArgs)
         FadeTimer.Stop()
         Dim first As Color = FadeColor1Box.BackColor, last As Color = FadeColor2Box.BackColor
         Dim start As Integer = SendRichTextBox.SelectionStart, length As Integer = SendRichTextBox.SelectionLength
@@ -418,22 +414,22 @@ Partial Public Class ChatForm
         SendRichTextBox.Select(start, length)
     End Sub
 
-    Private Sub SendRichTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SendRichTextBox_TextChanged(sender As Object, e As EventArgs)
         If fadeActive Then FadeTimer.Stop() : FadeTimer.Start()
         InputErrorProvider.SetError(SendRichTextBox, If(SendRichTextBox.TextLength > MaxLineLength, "The chat text is longer than " & MaxLineLength & " characters.", ""))
     End Sub
 
-    Private Sub ChatMultiplierBox_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChatMultiplierBox_ValueChanged(sender As Object, e As EventArgs)
         ChatMultiplier = CInt(ChatMultiplierBox.Value)
     End Sub
 
-    Private Sub SendRichTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub SendRichTextBox_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode <> Keys.Enter Then Return
         e.SuppressKeyPress = True
         SendChatText()
     End Sub
 
-    Private Sub SendButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SendButton_Click(sender As Object, e As EventArgs)
         SendChatText()
     End Sub
 
@@ -447,15 +443,13 @@ Partial Public Class ChatForm
         Next
         SendRichTextBox.Clear()
     End Sub
-#End Region
 
-#Region "Room"
     Dim RoomWindow, ChatWindow, InputWindow, SendWindow As IntPtr
 
     ''' <summary>
     ''' Puts the text into the room's input box and presses its send button with the space key.
     ''' </summary>
-    Private Sub PostToRoom(ByVal text As String)
+    Private Sub PostToRoom(text As String)
         If RoomCheckBox.Checked Then SetForegroundWindow(RoomWindow)
         SendMessage(InputWindow, WM_SETTEXT, 0, text)
         SendMessage(SendWindow, WM_KEYDOWN, SpaceKey, 0)
@@ -494,11 +488,11 @@ Partial Public Class ChatForm
         Return True
     End Function
 
-    Private Sub RoomPictureBox_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RoomPictureBox_Click(sender As Object, e As EventArgs)
         FindRoom()
     End Sub
 
-    Private Sub UserPictureBox_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UserPictureBox_Click(sender As Object, e As EventArgs)
         FindRoomParts()
     End Sub
 
@@ -511,7 +505,7 @@ Partial Public Class ChatForm
         Return System.Text.Encoding.Default.GetString(buffer, 0, length)
     End Function
 
-    Private Sub StartButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StartButton_Click(sender As Object, e As EventArgs)
         If Not FindRoomParts() Then
             ClientLabel.Text = ConnectionLabelText
             Return
@@ -523,14 +517,14 @@ Partial Public Class ChatForm
         ClientLabel.Text = "Watching " & RoomSelector.Text
     End Sub
 
-    Private Sub StopButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopButton_Click(sender As Object, e As EventArgs)
         UserTimer.Stop()
         StartButton.Enabled = True
         StopButton.Enabled = False
         ClientLabel.Text = ConnectionLabelText
     End Sub
 
-    Private Sub UserTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UserTimer_Tick(sender As Object, e As EventArgs)
         Dim line As String = ReadLastLine()
         If line = StoredText Then Return
         StoredText = line
@@ -544,16 +538,14 @@ Partial Public Class ChatForm
         NicknameTextBox.Text = text.Substring(0, joined)
         If GreeterCheckBox.Checked Then Greet(NicknameTextBox.Text)
     End Sub
-#End Region
 
-#Region "Greeting"
-    Private Function GreetingFor(ByVal name As String) As String
+    Private Function GreetingFor(name As String) As String
         Dim greeting As String = MessageTextBox.Text.Replace("%n", name)
         If CountryCheckBox.Checked Then greeting &= " " & CountryTextBox.Text.Replace("%c", CountryNameTextBox.Text)
         Return greeting
     End Function
 
-    Private Sub Greet(ByVal name As String)
+    Private Sub Greet(name As String)
         If UserCheckBox.Checked AndAlso UserListBox.Items.Contains(name) Then Return
         PostToRoom(GreetingFor(name))
         If Not UserListBox.Items.Contains(name) Then UserListBox.Items.Add(name)
@@ -561,11 +553,11 @@ Partial Public Class ChatForm
         If WebBrowserCheckBox.Checked Then OpenAddress(WebBrowserTextBox.Text.Replace("%n", name))
     End Sub
 
-    Private Sub NicknameTextBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NicknameTextBox_TextChanged(sender As Object, e As EventArgs)
         BotMessageRichTextBox.Text = GreetingFor(NicknameTextBox.Text)
     End Sub
 
-    Private Sub JoinMessageButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub JoinMessageButton_Click(sender As Object, e As EventArgs)
         If NicknameTextBox.Text = "" Then
             InputErrorProvider.SetError(NicknameTextBox, "Type the name to greet.")
             Return
@@ -574,31 +566,31 @@ Partial Public Class ChatForm
         Greet(NicknameTextBox.Text)
     End Sub
 
-    Private Sub GreeterCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GreeterCheckBox_CheckedChanged(sender As Object, e As EventArgs)
         MessageTextBox.Enabled = GreeterCheckBox.Checked
         JoinMessageButton.Enabled = GreeterCheckBox.Checked
     End Sub
 
-    Private Sub EditButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub EditButton_Click(sender As Object, e As EventArgs)
         MessageTextBox.ReadOnly = Not MessageTextBox.ReadOnly
         EditButton.Text = If(MessageTextBox.ReadOnly, "Edit", "Done")
     End Sub
 
-    Private Sub CountryCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CountryCheckBox_CheckedChanged(sender As Object, e As EventArgs)
         CountryNameTextBox.Enabled = CountryCheckBox.Checked
         CountryTextBox.Enabled = CountryCheckBox.Checked
         CountryLabel.Text = If(CountryCheckBox.Checked, "", CountryLabelText)
     End Sub
 
-    Private Sub CountryPictureBox_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CountryPictureBox_Click(sender As Object, e As EventArgs)
         CountryCheckBox.Checked = Not CountryCheckBox.Checked
     End Sub
 
-    Private Sub WebBrowserCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub WebBrowserCheckBox_CheckedChanged(sender As Object, e As EventArgs)
         WebBrowserTextBox.Enabled = WebBrowserCheckBox.Checked
     End Sub
 
-    Private Sub DeleteButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeleteButton_Click(sender As Object, e As EventArgs)
         If UserListBox.SelectedIndex < 0 Then
             InputErrorProvider.SetError(UserListBox, "Select the name to delete.")
             Return
@@ -607,10 +599,8 @@ Partial Public Class ChatForm
         UserListBox.Items.RemoveAt(UserListBox.SelectedIndex)
         UserCountLabel.Text = "Greeted: " & UserListBox.Items.Count
     End Sub
-#End Region
 
-#Region "Archive"
-    Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs)
         If ArchiveTextBox.Text = "" Then
             InputErrorProvider.SetError(ArchiveTextBox, "Type the name of the file to save to.")
             Return
@@ -619,14 +609,14 @@ Partial Public Class ChatForm
         System.IO.File.WriteAllText(ArchiveTextBox.Text, ArchiveRichTextBox.Text)
     End Sub
 
-    Private Sub ClearButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ClearButton_Click(sender As Object, e As EventArgs)
         ArchiveRichTextBox.Clear()
     End Sub
 
     ''' <summary>
     ''' Moves the archive's view by the given number of lines from the line of its caret.
     ''' </summary>
-    Private Sub ScrollArchive(ByVal lines As Integer)
+    Private Sub ScrollArchive(lines As Integer)
         Dim last As Integer = ArchiveRichTextBox.GetLineFromCharIndex(ArchiveRichTextBox.TextLength)
         Dim line As Integer = Math.Max(0, Math.Min(last, ArchiveRichTextBox.GetLineFromCharIndex(ArchiveRichTextBox.SelectionStart) + lines))
         ArchiveRichTextBox.Select(ArchiveRichTextBox.GetFirstCharIndexFromLine(line), 0)
@@ -634,27 +624,25 @@ Partial Public Class ChatForm
         If line = last Then Scrolling = True
     End Sub
 
-    Private Sub UpButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UpButton_Click(sender As Object, e As EventArgs)
         Scrolling = False
         ScrollArchive(-1)
     End Sub
 
-    Private Sub DownButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DownButton_Click(sender As Object, e As EventArgs)
         ScrollArchive(1)
     End Sub
 
-    Private Sub ScrollTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ScrollTimer_Tick(sender As Object, e As EventArgs)
         If Not Scrolling Then Return
         ArchiveRichTextBox.Select(ArchiveRichTextBox.TextLength, 0)
         ArchiveRichTextBox.ScrollToCaret()
     End Sub
-#End Region
 
-#Region "Links and about"
     ''' <summary>
     ''' Opens the address in the web browser; where Mono cannot open an address itself, through xdg-open.
     ''' </summary>
-    Private Sub OpenAddress(ByVal address As String)
+    Private Sub OpenAddress(address As String)
         Try
             Process.Start(address)
         Catch ex As System.ComponentModel.Win32Exception
@@ -662,43 +650,42 @@ Partial Public Class ChatForm
         End Try
     End Sub
 
-    Private Sub FirstLinkLabel_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub FirstLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
         OpenAddress(FirstLinkLabel.Text)
     End Sub
 
-    Private Sub SecondLinkLabel_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub SecondLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
         OpenAddress(SecondLinkLabel.Text)
     End Sub
 
-    Private Sub WebsiteMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub WebsiteMenuItem_Click(sender As Object, e As EventArgs)
         OpenAddress(FirstLinkLabel.Text)
     End Sub
 
-    Private Sub SecondAboutMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SecondAboutMenuItem_Click(sender As Object, e As EventArgs)
         With My.Application.Info
             MessageBox.Show(.ProductName & " " & .Version.ToString() & vbCrLf & .Copyright, "About " & .ProductName)
         End With
     End Sub
 
-    Private Sub CreditsButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreditsButton_Click(sender As Object, e As EventArgs)
         With My.Application.Info
             MessageBox.Show(.ProductName & " is made by " & .CompanyName & "." & vbCrLf & .Copyright, "Credits")
         End With
     End Sub
 
-    Private Sub CreditsMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CreditsMenuItem_Click(sender As Object, e As EventArgs)
         CreditsButton_Click(sender, e)
     End Sub
 
-    Private Sub HowToUseMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HowToUseMenuItem_Click(sender As Object, e As EventArgs)
         MessageBox.Show("1. Type the room window's title and click the blue box beside it." & vbCrLf &
                         "2. Press Start: each user who joins the room is greeted." & vbCrLf &
                         "3. Type chat text, format it and press Send or Enter to post it to the room.", "How to use " & My.Application.Info.ProductName)
     End Sub
 
-    Private Sub ExtraButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExtraButton_Click(sender As Object, e As EventArgs)
         ExtraGroup.Visible = Not ExtraGroup.Visible
     End Sub
-#End Region
 
 End Class
