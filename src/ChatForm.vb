@@ -614,11 +614,12 @@ Partial Public Class ChatForm
     End Sub
 
     ''' <summary>
-    ''' Moves the archive's view by the given number of lines from the line of its caret.
+    ''' Moves the archive's view by the given number of lines past its first or last visible line.
     ''' </summary>
     Private Sub ScrollArchive(lines As Integer)
+        Dim edge As New Point(1, If(lines < 0, 1, ArchiveRichTextBox.ClientSize.Height - 2))
         Dim last As Integer = ArchiveRichTextBox.GetLineFromCharIndex(ArchiveRichTextBox.TextLength)
-        Dim line As Integer = Math.Max(0, Math.Min(last, ArchiveRichTextBox.GetLineFromCharIndex(ArchiveRichTextBox.SelectionStart) + lines))
+        Dim line As Integer = Math.Max(0, Math.Min(last, ArchiveRichTextBox.GetLineFromCharIndex(ArchiveRichTextBox.GetCharIndexFromPosition(edge)) + lines))
         ArchiveRichTextBox.Select(ArchiveRichTextBox.GetFirstCharIndexFromLine(line), 0)
         ArchiveRichTextBox.ScrollToCaret()
         If line = last Then Scrolling = True

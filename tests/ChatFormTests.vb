@@ -173,19 +173,24 @@ Public Class ChatFormTests
     End Sub
 
     <Fact>
-    Public Sub ArchiveMovesByLinesAndFollowsItsEndFromTheLastLine()
+    Public Sub ArchiveViewMovesByLinesAndFollowsTheEndOnlyFromTheLastLine()
         Using form = OpenForm()
             Dim archive As RichTextBox = form.ArchiveRichTextBox
-            archive.Text = "1" & vbLf & "2" & vbLf & "3"
-            archive.Select(0, 0)
+            Dim lineAt As Func(Of Integer, Integer) = Function(y) archive.GetLineFromCharIndex(archive.GetCharIndexFromPosition(New Point(1, y)))
+            Dim atEnd As Func(Of Boolean) = Function() lineAt(archive.ClientSize.Height - 2) = archive.GetLineFromCharIndex(archive.TextLength)
+            archive.Text = String.Join(vbLf, Enumerable.Range(1, 20))
             form.DownButton.PerformClick()
-            Assert.Equal(1, archive.GetLineFromCharIndex(archive.SelectionStart))
-            form.DownButton.PerformClick()
-            archive.Text &= vbLf & "4"
-            Assert.True(Pump(Function() archive.SelectionStart = archive.TextLength))
+            Assert.Equal(1, lineAt(1))
+            Do Until atEnd()
+                form.DownButton.PerformClick()
+            Loop
+            archive.Text &= vbLf & String.Join(vbLf, Enumerable.Range(21, 20))
+            Assert.True(Pump(atEnd))
+            Dim top As Integer = lineAt(1)
             form.UpButton.PerformClick()
-            archive.Text &= vbLf & "5"
-            Assert.False(Pump(Function() archive.SelectionStart = archive.TextLength))
+            Assert.Equal(top - 1, lineAt(1))
+            archive.Text &= vbLf & "41"
+            Assert.False(Pump(atEnd))
         End Using
     End Sub
 
