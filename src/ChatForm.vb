@@ -532,7 +532,9 @@ Partial Public Class ChatForm
         Dim text As String = line
         If text.StartsWith("[") AndAlso text.IndexOf("]") > 0 Then text = text.Substring(text.IndexOf("]") + 1).TrimStart()
         LastLineNoTimeStampBox.Text = text
+        Dim top As Integer = ArchiveRichTextBox.GetCharIndexFromPosition(New Point(1, 1))
         ArchiveRichTextBox.AppendText(line & vbLf)
+        If Not Scrolling Then ArchiveRichTextBox.Select(top, 0) : ArchiveRichTextBox.ScrollToCaret()
         Dim joined As Integer = text.IndexOf(" has joined")
         If joined <= 0 Then Return
         NicknameTextBox.Text = text.Substring(0, joined)
