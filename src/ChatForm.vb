@@ -55,7 +55,7 @@ Partial Public Class ChatForm
     ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
     End Function
 
-    <DllImport("USER32", EntryPoint:="SendMessageW", ExactSpelling:=True, SetLastError:=True)> _
+    <DllImport("USER32", EntryPoint:="SendMessageW", ExactSpelling:=True, SetLastError:=True, CharSet:=CharSet.Unicode)> _
     Private Shared Function SendMessage(ByVal HWnd As IntPtr, _
     ByVal Msg As Int32, ByVal wParam As Int32, ByVal lParam As System.Text.StringBuilder) As Int32
     End Function
@@ -65,7 +65,7 @@ Partial Public Class ChatForm
     ''' cannot grow it, so for messages that return text the string must already be padded to the
     ''' length expected.
     ''' </summary>
-    <DllImport("USER32", EntryPoint:="SendMessageW", ExactSpelling:=True, SetLastError:=True)> _
+    <DllImport("USER32", EntryPoint:="SendMessageW", ExactSpelling:=True, SetLastError:=True, CharSet:=CharSet.Unicode)> _
        Private Shared Function SendMessage(ByVal HWnd As IntPtr, _
        ByVal Msg As Int32, ByVal wParam As Int32, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lParam As String) As Int32
     End Function
@@ -89,7 +89,7 @@ Partial Public Class ChatForm
     ''' </summary>
     <DllImport("user32", ExactSpelling:=True, SetLastError:=True)> _
        Public Shared Function PostMessageA(ByVal hwnd As IntPtr, ByVal wMsg As Int32, _
-       ByVal wParam As Int32, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lParam As String) As Integer
+       ByVal wParam As Int32, ByVal lParam As IntPtr) As Integer
     End Function
 
     ''' <summary>
@@ -451,7 +451,7 @@ Partial Public Class ChatForm
     ''' </summary>
     Private Sub PostToRoom(text As String)
         If RoomCheckBox.Checked Then SetForegroundWindow(RoomWindow)
-        SendMessage(InputWindow, WM_SETTEXT, 0, text)
+        SendMessage(InputWindow, WM_SETTEXT, 0, New System.Text.StringBuilder(text))
         SendMessage(SendWindow, WM_KEYDOWN, SpaceKey, 0)
         SendMessage(SendWindow, WM_KEYUP, SpaceKey, 0)
     End Sub
@@ -498,11 +498,11 @@ Partial Public Class ChatForm
 
     Private Function ReadLastLine() As String
         Dim count As Integer = SendMessage(ChatWindow, EM_GETLINECOUNT, 0, 0)
-        Dim buffer(MaxLineLength) As Byte
+        Dim buffer(2 * MaxLineLength) As Byte
         buffer(0) = MaxLineLength And &HFF
         buffer(1) = MaxLineLength >> 8
         Dim length As Integer = SendMessage(ChatWindow, EM_GETLINE, count - 1, buffer)
-        Return System.Text.Encoding.Default.GetString(buffer, 0, length)
+        Return System.Text.Encoding.Unicode.GetString(buffer, 0, 2 * length)
     End Function
 
     Private Sub StartButton_Click(sender As Object, e As EventArgs)

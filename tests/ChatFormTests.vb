@@ -133,13 +133,13 @@ Public Class ChatFormTests
             form.UserCheckBox.Checked = True
             form.CountryCheckBox.Checked = True
             form.CountryNameTextBox.Text = "Norway"
-            File.AppendAllText(Room, "[10:01] Visitor1 has joined the room" & vbLf)
+            File.AppendAllText(Room, "[10:01] Jürgen has joined the room" & vbLf)
             Assert.True(Pump(Function() form.UserListBox.Items.Count = 1))
-            Assert.Equal("Visitor1 has joined the room", form.LastLineNoTimeStampBox.Text)
-            Assert.Equal("Welcome to the room, Visitor1! Greetings to everyone in Norway.", LastRoomLine())
-            File.AppendAllText(Room, "[10:02] Visitor1 has joined the room" & vbLf)
+            Assert.Equal("Jürgen has joined the room", form.LastLineNoTimeStampBox.Text)
+            Assert.Equal("Welcome to the room, Jürgen! Greetings to everyone in Norway.", LastRoomLine())
+            File.AppendAllText(Room, "[10:02] Jürgen has joined the room" & vbLf)
             Assert.True(Pump(Function() form.LastLineTextBox.Text.StartsWith("[10:02]")))
-            Assert.Equal("[10:02] Visitor1 has joined the room", LastRoomLine())
+            Assert.Equal("[10:02] Jürgen has joined the room", LastRoomLine())
         End Using
     End Sub
 

@@ -2,16 +2,18 @@
    the greeter makes, over a room file ($ROOM_FILE, else room.txt in the working folder). Its first
    line is the room's title, every other line a line of chat; it is read at each call. Windows: 1 the
    room, 2 its chat text, 3 its input box, 4 its send button. The space key pressed on the send
-   button appends the input box's text to the file as one line and empties the box. */
+   button appends the input box's text to the file as one line and empties the box. Text
+   passed is UTF-16, the file's UTF-8. */
 #define _GNU_SOURCE
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
 #include <stdint.h>
+#include <iconv.h>
 
 enum { ROOM = 1, CHAT, INPUT, SEND };
 enum { WM_SETTEXT = 0x0C, WM_KEYDOWN = 0x100, WM_KEYUP = 0x101, EM_GETLINECOUNT = 0xBA, EM_GETLINE = 0xC4, SPACE_KEY = 0x20 };
-/* Screen rectangles (left, top, right, bottom): chat text on top, input box bottom left, send button bottom right. */
+/* Screen rectangles: left, top, right, bottom. */
 static const int rects[5][4] = { {0}, {100, 100, 500, 400}, {100, 100, 500, 300}, {100, 300, 400, 400}, {400, 300, 500, 400} };
 static const char *classes[5] = { "", "DlgGroupChat Window Class", "RichEdit20W", "RichEdit20W", "Button" };
 static char input[65536];
@@ -36,6 +38,15 @@ static int read_line(int n, char *buf, size_t size)
     free(line);
     fclose(f);
     return count;
+}
+
+static size_t convert(const char *to, const char *from, char *in, size_t n, char *out, size_t size)
+{
+    iconv_t cd = iconv_open(to, from);
+    char *end = out;
+    iconv(cd, &in, &n, &end, &size);
+    iconv_close(cd);
+    return end - out;
 }
 
 intptr_t FindWindowA(const char *cls, const char *title)
@@ -79,15 +90,16 @@ intptr_t SendMessageW(intptr_t hwnd, int msg, int wparam, intptr_t lparam)
     }
     if (hwnd == CHAT && msg == EM_GETLINE) {
         unsigned char *buffer = (unsigned char *)lparam;
-        size_t size = buffer[0] | buffer[1] << 8, length;
+        size_t size = buffer[0] | buffer[1] << 8;
         char line[65536] = "";
         read_line(wparam + 1, line, sizeof line);
-        length = strlen(line) < size ? strlen(line) : size;
-        memcpy(buffer, line, length);
-        return length;
+        return convert("UTF-16LE", "UTF-8", line, strlen(line), (char *)buffer, size * 2) / 2;
     }
     if (hwnd == INPUT && msg == WM_SETTEXT) {
-        snprintf(input, sizeof input, "%s", lparam ? (const char *)lparam : "");
+        const uint16_t *text = (const uint16_t *)lparam;
+        size_t n = 0;
+        while (text && text[n]) n++;
+        input[convert("UTF-8", "UTF-16LE", (char *)text, n * 2, input, sizeof input - 1)] = 0;
         return 1;
     }
     if (hwnd == SEND && wparam == SPACE_KEY && msg == WM_KEYDOWN) pressed = 1;
