@@ -112,7 +112,7 @@ Partial Class ChatForm
         InfoLabel = New Label()
         ChatColorDialog = New ColorDialog()
         InputErrorProvider = New ErrorProvider(components)
-        ToolTip = New System.Windows.Forms.ToolTip(components)
+        ToolTip = New ToolTip(components)
         FadeTimer = New Timer(components)
         UserTimer = New Timer(components)
         ScrollTimer = New Timer(components)
