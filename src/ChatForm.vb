@@ -143,16 +143,16 @@ Partial Public Class ChatForm
     ''' Field initialisers run in the constructor before InitializeComponent, so these lookups
     ''' happen at construction time. A nonzero value means True.
     ''' </summary>
-    Dim Scrolling As Boolean = ConstantLookup.mn(4812) <> 0
+    Dim Scrolling As Boolean = ConstantLookup.Value(4812) <> 0
     Dim reload As Boolean
     Dim reloadPending As Boolean
-    Dim ColorSet1 As Integer = ConstantLookup.mn(4816)
-    Dim ColorSet2 As Integer = ConstantLookup.mn(4820)
+    Dim ColorSet1 As Integer = ConstantLookup.Value(4816)
+    Dim ColorSet2 As Integer = ConstantLookup.Value(4820)
     Dim CustomColor1 As Color = Color.Black
     Dim CustomColor2 As Color
-    Dim fadeActive As Boolean = ConstantLookup.mn(4824) <> 0
+    Dim fadeActive As Boolean = ConstantLookup.Value(4824) <> 0
     Dim fadeReversed As Boolean
-    Dim mChatMultiplier As Integer = ConstantLookup.mn(4828)
+    Dim mChatMultiplier As Integer = ConstantLookup.Value(4828)
 
     ''' <summary>
     ''' Handlers are attached only after InitializeComponent, because the controls are Nothing
@@ -237,22 +237,22 @@ Partial Public Class ChatForm
     End Property
     Public ReadOnly Property ConnectionLabelText() As String
         Get
-            Return ResourceStrings.nw(3822)
+            Return ResourceStrings.Value(3822)
         End Get
     End Property
     Public ReadOnly Property RoomLabelText() As String
         Get
-            Return ResourceStrings.nw(3873)
+            Return ResourceStrings.Value(3873)
         End Get
     End Property
     Public ReadOnly Property UserLabelText() As String
         Get
-            Return ResourceStrings.nw(3873)
+            Return ResourceStrings.Value(3873)
         End Get
     End Property
     Public ReadOnly Property CountryLabelText() As String
         Get
-            Return ResourceStrings.nw(3896)
+            Return ResourceStrings.Value(3896)
         End Get
     End Property
     ''' <summary>
@@ -260,32 +260,32 @@ Partial Public Class ChatForm
     ''' </summary>
     Public ReadOnly Property MinFadeInterval() As Integer
         Get
-            Return ConstantLookup.mn(3312)
+            Return ConstantLookup.Value(3312)
         End Get
     End Property
     Public ReadOnly Property MaxFadeInterval() As Integer
         Get
-            Return ConstantLookup.mn(3316)
+            Return ConstantLookup.Value(3316)
         End Get
     End Property
     Public ReadOnly Property FadeStepCount() As Integer
         Get
-            Return ConstantLookup.mn(3320)
+            Return ConstantLookup.Value(3320)
         End Get
     End Property
     Public ReadOnly Property FadeStartDelay() As Integer
         Get
-            Return ConstantLookup.mn(3324)
+            Return ConstantLookup.Value(3324)
         End Get
     End Property
     Public ReadOnly Property FadeEndDelay() As Integer
         Get
-            Return ConstantLookup.mn(3328)
+            Return ConstantLookup.Value(3328)
         End Get
     End Property
     Public ReadOnly Property FadeTickInterval() As Integer
         Get
-            Return ConstantLookup.mn(3332)
+            Return ConstantLookup.Value(3332)
         End Get
     End Property
 #End Region

@@ -1,6 +1,6 @@
 ' The table of the program's hidden strings is not part of the sources: every offset gives String.Empty.
 Module ResourceStrings
-    Function nw(ByVal offset As Integer) As String
+    Function Value(ByVal offset As Integer) As String
         Return String.Empty
     End Function
 End Module
