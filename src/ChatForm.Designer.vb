@@ -103,7 +103,7 @@ Partial Class ChatForm
         ExtraButton = New Button()
         CreditsButton = New Button()
         ExtraGroup = New GroupBox()
-        UnknownTextBox = New TextBox()
+        RoomClassTextBox = New TextBox()
         WebBrowserCheckBox = New CheckBox()
         WebBrowserTextBox = New TextBox()
         FirstLinkLabel = New LinkLabel()
@@ -265,10 +265,10 @@ Partial Class ChatForm
         CreditsButton.Text = "Credits"
         ExtraGroup.Text = "Extra"
         ExtraGroup.SetBounds(670, 392, 200, 110)
-        ExtraGroup.Controls.AddRange(New Control() {UnknownTextBox, WebBrowserCheckBox, WebBrowserTextBox})
+        ExtraGroup.Controls.AddRange(New Control() {RoomClassTextBox, WebBrowserCheckBox, WebBrowserTextBox})
         ExtraGroup.Visible = False
-        UnknownTextBox.SetBounds(8, 20, 182, 22)
-        UnknownTextBox.Text = "DlgGroupChat Window Class"
+        RoomClassTextBox.SetBounds(8, 20, 182, 22)
+        RoomClassTextBox.Text = "DlgGroupChat Window Class"
         WebBrowserCheckBox.SetBounds(8, 46, 182, 24)
         WebBrowserCheckBox.Text = "Open a page for each user"
         WebBrowserTextBox.SetBounds(8, 74, 182, 22)
@@ -388,6 +388,6 @@ Partial Class ChatForm
     Friend WithEvents TopicTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ExtraButton As System.Windows.Forms.Button
     Friend WithEvents ExtraGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents UnknownTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RoomClassTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RoomSelector As PalRoomSelector.ctrlRoomSelector
 End Class

@@ -219,7 +219,7 @@ Partial Public Class ChatForm
         AddHandler UserPictureBox.Click, AddressOf UserPictureBox_Click
         AddHandler CountryPictureBox.Click, AddressOf CountryPictureBox_Click
         AddHandler ExtraButton.Click, AddressOf ExtraButton_Click
-        AddHandler UnknownTextBox.MouseEnter, AddressOf UnknownTextBox_MouseEnter
+        AddHandler RoomClassTextBox.MouseEnter, AddressOf RoomClassTextBox_MouseEnter
     End Sub
 
 #Region "Properties"
@@ -342,7 +342,7 @@ Partial Public Class ChatForm
         InfoLabel.Text = "Greets a user in the greeted list no second time."
     End Sub
 
-    Private Sub UnknownTextBox_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub RoomClassTextBox_MouseEnter(sender As Object, e As EventArgs)
         InfoLabel.Text = "The window class of the chat program's room."
     End Sub
 
@@ -457,7 +457,7 @@ Partial Public Class ChatForm
     End Sub
 
     Private Function FindRoom() As Boolean
-        Dim roomClass As String = UnknownTextBox.Text, title As String = RoomSelector.Text
+        Dim roomClass As String = RoomClassTextBox.Text, title As String = RoomSelector.Text
         RoomWindow = FindWindow(roomClass, title)
         If RoomWindow = IntPtr.Zero Then
             RoomLabel.Text = RoomLabelText
