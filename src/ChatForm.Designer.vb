@@ -106,7 +106,7 @@ Partial Class ChatForm
         RoomClassTextBox = New TextBox()
         WebBrowserCheckBox = New CheckBox()
         WebBrowserTextBox = New TextBox()
-        FirstLinkLabel = New LinkLabel()
+        WebsiteLinkLabel = New LinkLabel()
         SecondLinkLabel = New LinkLabel()
         PromptLabel = New Label()
         InfoLabel = New Label()
@@ -274,8 +274,8 @@ Partial Class ChatForm
         WebBrowserTextBox.SetBounds(8, 74, 182, 22)
         WebBrowserTextBox.Text = "https://example.com/users/%n"
         WebBrowserTextBox.Enabled = False
-        FirstLinkLabel.SetBounds(670, 508, 200, 18)
-        FirstLinkLabel.Text = "https://example.com/"
+        WebsiteLinkLabel.SetBounds(670, 508, 200, 18)
+        WebsiteLinkLabel.Text = "https://example.com/"
         SecondLinkLabel.SetBounds(670, 528, 200, 18)
         SecondLinkLabel.Text = "https://example.com/help/"
         PromptLabel.SetBounds(10, 548, 860, 18)
@@ -289,7 +289,7 @@ Partial Class ChatForm
         ScrollTimer.Interval = 500
         ScrollTimer.Enabled = True
         ClientSize = New Size(880, 595)
-        Controls.AddRange(New Control() {MainMenuStrip, SettingsGroup, RoomGroup, UserGroup, GreeterCheckBox, MessageHintLabel, MessageTextBox, EditButton, NicknameHintLabel, NicknameTextBox, JoinMessageButton, BotMessageRichTextBox, CountryGroup, LineHintLabel, LastLineTextBox, LastLineHintLabel, LastLineNoTimeStampBox, ArchiveRichTextBox, UpButton, DownButton, ArchiveTextBox, SaveButton, ClearButton, SecondGroup, ExtraButton, CreditsButton, ExtraGroup, FirstLinkLabel, SecondLinkLabel, PromptLabel, InfoLabel})
+        Controls.AddRange(New Control() {MainMenuStrip, SettingsGroup, RoomGroup, UserGroup, GreeterCheckBox, MessageHintLabel, MessageTextBox, EditButton, NicknameHintLabel, NicknameTextBox, JoinMessageButton, BotMessageRichTextBox, CountryGroup, LineHintLabel, LastLineTextBox, LastLineHintLabel, LastLineNoTimeStampBox, ArchiveRichTextBox, UpButton, DownButton, ArchiveTextBox, SaveButton, ClearButton, SecondGroup, ExtraButton, CreditsButton, ExtraGroup, WebsiteLinkLabel, SecondLinkLabel, PromptLabel, InfoLabel})
         Text = My.Application.Info.ProductName
         ResumeLayout(False)
         PerformLayout()
@@ -367,7 +367,7 @@ Partial Class ChatForm
     Friend WithEvents SecondAboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreditsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HowToUseMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FirstLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents WebsiteLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents PromptLabel As System.Windows.Forms.Label
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents WebsiteMenuItem As System.Windows.Forms.ToolStripMenuItem

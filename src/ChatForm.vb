@@ -202,7 +202,7 @@ Partial Public Class ChatForm
         AddHandler SecondAboutMenuItem.Click, AddressOf SecondAboutMenuItem_Click
         AddHandler CreditsMenuItem.Click, AddressOf CreditsMenuItem_Click
         AddHandler HowToUseMenuItem.Click, AddressOf HowToUseMenuItem_Click
-        AddHandler FirstLinkLabel.LinkClicked, AddressOf FirstLinkLabel_LinkClicked
+        AddHandler WebsiteLinkLabel.LinkClicked, AddressOf WebsiteLinkLabel_LinkClicked
         AddHandler WebsiteMenuItem.Click, AddressOf WebsiteMenuItem_Click
         AddHandler CountryCheckBox.MouseEnter, AddressOf CountryCheckBox_MouseEnter
         AddHandler CountryCheckBox.CheckedChanged, AddressOf CountryCheckBox_CheckedChanged
@@ -653,8 +653,8 @@ Partial Public Class ChatForm
         End Try
     End Sub
 
-    Private Sub FirstLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
-        OpenAddress(FirstLinkLabel.Text)
+    Private Sub WebsiteLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+        OpenAddress(WebsiteLinkLabel.Text)
     End Sub
 
     Private Sub SecondLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
@@ -662,7 +662,7 @@ Partial Public Class ChatForm
     End Sub
 
     Private Sub WebsiteMenuItem_Click(sender As Object, e As EventArgs)
-        OpenAddress(FirstLinkLabel.Text)
+        OpenAddress(WebsiteLinkLabel.Text)
     End Sub
 
     Private Sub SecondAboutMenuItem_Click(sender As Object, e As EventArgs)

@@ -200,7 +200,7 @@ Public Class ChatFormTests
         Environment.SetEnvironmentVariable("BROWSER_LOG", log)
         Using form = OpenForm()
             form.WebsiteMenuItem.PerformClick()
-            Assert.True(Pump(Function() File.ReadAllText(log).Contains(form.FirstLinkLabel.Text)))
+            Assert.True(Pump(Function() File.ReadAllText(log).Contains(form.WebsiteLinkLabel.Text)))
         End Using
     End Sub
 
