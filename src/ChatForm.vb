@@ -101,7 +101,7 @@ Partial Public Class ChatForm
     End Function
 
 
-#Region "Functions_defination"
+#Region "Function declarations"
     <DllImport("user32", EntryPoint:="FindWindowA", ExactSpelling:=True, SetLastError:=True)> Private Shared Function FindWindow(<MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpClassName As String, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpCaption As String) As IntPtr
     End Function
     <DllImport("User32", ExactSpelling:=True, SetLastError:=True)> Private Shared Function GetWindowRect(ByVal hwnd As IntPtr, ByRef lpRect As WindowRect) As Boolean
